@@ -15,6 +15,13 @@ Public Class StartTests
         Return calc
     End Function
 
+    Friend Shared Function evaluate(ByVal text As String) As String
+        Dim calc = shown()
+        calc.expression.Text = text
+        calc.eqls.PerformClick()
+        Return calc.value.Text
+    End Function
+
     <Fact>
     Public Sub ToolWindowsDockOnTheRightEdge()
         Dim calc = shown()
