@@ -198,9 +198,9 @@ Public Class Number
 
         'Complex Exponentiation Formula
         c.modulus = (a.modulus ^ (b.modulus * x)) * (y ^ (-a.amplitude * b.modulus * Math.Sin(b.amplitude)))   'Find the modulus
-        ' The amplitude is computed with both terms negated and is not wrapped until the next
+        ' For a = r∠θ and b = c+di the amplitude is d*ln(r) + c*θ, not wrapped until the next
         ' line.
-        c.amplitude = (b.modulus * Math.Sin(-1 * b.amplitude) * Math.Log(a.modulus)) - (a.amplitude * b.modulus * x)    'Find the new amplitude
+        c.amplitude = (b.modulus * Math.Sin(b.amplitude) * Math.Log(a.modulus)) + (a.amplitude * b.modulus * x)    'Find the new amplitude
         ' Mod keeps the sign of its left side, so the angle can stay negative but stays under 2pi
         ' in size.
         c.amplitude = c.amplitude Mod (2 * Math.PI)
@@ -304,15 +304,15 @@ Public Class Number
             p.amplitude = x.rval        'Change x.rval to radian and assign
 
             ' The real value of x is read as an angle in the selected unit and converted to
-            ' radians. Me supplies the modulus, and a non-zero amplitude on Me flips the sign of
-            ' the angle.
+            ' radians. Me supplies the modulus, and a non-zero amplitude on Me (a negative Me)
+            ' turns the point half a turn.
             If calculator.Angle.SelectedItem = "degree" Then
                 p.amplitude = (p.amplitude * Math.PI) / 180.0
             ElseIf calculator.Angle.SelectedItem = "grade" Then
                 p.amplitude = (p.amplitude * Math.PI) / 200.0
             End If
 
-            If Not (amplitude = 0) Then p.amplitude = p.amplitude * -1.0
+            If Not (amplitude = 0) Then p.amplitude = p.amplitude + Math.PI
 
             p.rval = p.modulus * Math.Cos(p.amplitude)
             p.rval = Math.Round(p.rval, 14)

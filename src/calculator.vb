@@ -98,12 +98,12 @@ Public Class calculator
         Loop
     End Function
 
-    Private Function signed() As Number        'A unary minus binds looser than ^ and L
+    Private Function signed() As Number        'A unary minus binds looser than ^ and ∠
         If take("-") Then Return -signed()
         Return polar()
     End Function
 
-    Private Function polar() As Number         'r L θ is r.polarise(θ), θ in the Angle unit
+    Private Function polar() As Number         'r∠θ is r.polarise(θ), θ in the Angle unit
         Dim x As Number = power()
         If take(L.Text) Then Return x.polarise(signed())
         Return x

@@ -54,4 +54,19 @@ Public Class NumberTests
         Assert.Equal(text, b.fw())
         Assert.Equal(CStr(a), CStr(b))
     End Sub
+
+    <Fact>
+    Public Sub PowerWithAComplexSide()
+        StartTests.shown()
+        Assert.Equal("0-1i", StartTests.evaluate("i^3"))
+        Assert.Equal("0.769238901363972+0.638961276313635i", StartTests.evaluate("2^i"))
+    End Sub
+
+    <Fact>
+    Public Sub NegativeModulusTurnsHalfAround()
+        Dim calc = StartTests.shown()
+        calc.Angle.SelectedItem = "degree"
+        Assert.Equal("-4.33012701892219-2.5i", StartTests.evaluate("-(5∠30)"))
+        Assert.Equal("-4.33012701892219-2.5i", StartTests.evaluate("(0-5)∠30"))
+    End Sub
 End Class

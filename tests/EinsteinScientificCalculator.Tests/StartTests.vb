@@ -4,7 +4,7 @@
 Public Class StartTests
     ''' <summary>
     ''' The calculator the program shows (its default instance), shown before a click since a
-    ''' hidden button's PerformClick does nothing.
+    ''' hidden button's PerformClick does nothing, with Polar off and Angle radian.
     ''' </summary>
     Friend Shared Function shown() As calculator
         Dim calc As calculator = Einstein_Scientific_Calculator.My.MyProject.Forms.calculator
@@ -16,7 +16,7 @@ Public Class StartTests
     End Function
 
     Friend Shared Function evaluate(ByVal text As String) As String
-        Dim calc = shown()
+        Dim calc As calculator = Einstein_Scientific_Calculator.My.MyProject.Forms.calculator
         calc.expression.Text = text
         calc.eqls.PerformClick()
         Return calc.value.Text
