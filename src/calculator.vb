@@ -128,6 +128,9 @@ Public Class calculator
         End If
         If take(seriesfrm.sadd.Text) Then Return series(False)
         If take(seriesfrm.spr.Text) Then Return series(True)
+        For Each fn In {"sin", "cos", "tan", "asin", "acos", "atan"}
+            If take(fn) Then Return trig(fn, factor())
+        Next
 
         ' The memory symbols are the memory buttons' captions.
         Dim slots() As Button = {memoryfrm.A, memoryfrm.B, memoryfrm.C, memoryfrm.D, memoryfrm.E, memoryfrm.F, memoryfrm.M, memoryfrm.X, memoryfrm.Y}
@@ -164,6 +167,32 @@ Public Class calculator
         Loop While k <= seriesfrm.Irange(1)
         index = outer
         Return total
+    End Function
+
+    ''' <summary>
+    ''' The argument of sin, cos and tan, and the result of their inverses, are in the Angle unit. An
+    ''' argument that is not real gives NaN, as Number's Mod does.
+    ''' </summary>
+    Private Function trig(ByVal fn As String, ByVal x As Number) As Number
+        If Not x.real() Then Return Double.NaN
+        Dim half As Double = Math.PI    'Half a turn in the Angle unit
+        If Angle.SelectedItem = "degree" Then half = 180.0
+        If Angle.SelectedItem = "grade" Then half = 200.0
+        Dim v As Double = x.rval
+        Select Case fn
+            Case "sin"
+                Return Math.Sin(v * Math.PI / half)
+            Case "cos"
+                Return Math.Cos(v * Math.PI / half)
+            Case "tan"
+                Return Math.Tan(v * Math.PI / half)
+            Case "asin"
+                Return Math.Asin(v) * half / Math.PI
+            Case "acos"
+                Return Math.Acos(v) * half / Math.PI
+            Case Else
+                Return Math.Atan(v) * half / Math.PI
+        End Select
     End Function
 
     Private Sub L_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles L.Click
