@@ -204,6 +204,7 @@ Public Class Number
         ' Mod keeps the sign of its left side, so the angle can stay negative but stays under 2pi
         ' in size.
         c.amplitude = c.amplitude Mod (2 * Math.PI)
+        If c.modulus = 0 Then c.amplitude = 0    'A zero result has no angle, and 0*ln(0) would make it NaN
         x = c.modulus * Math.Cos(c.amplitude)
         y = c.modulus * Math.Sin(c.amplitude)
 

@@ -13,6 +13,7 @@ Public Class NumberTests
         Assert.Equal("5-1i", CStr(a * b))
         Assert.Equal("0+1i", CStr(complex(1, 1) / b))
         Assert.Equal("8", CStr(New Number(2) ^ New Number(3)))
+        Assert.Equal("0", CStr(New Number(0) ^ New Number(2)))
         Assert.Equal("1", CStr(New Number(7) Mod New Number(3)))
         Assert.Equal("-3-2i", CStr(-a))
     End Sub
