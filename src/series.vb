@@ -5,20 +5,20 @@ Public Class series
     ''' </summary>
     Public Irange(3) As Integer
 
-    Private Sub trign_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
+    Private Sub series_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
         calculator.trigfn.inv.Checked = False
 
         calculator.Select()
     End Sub
 
-    Sub trign_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Sub series_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         BackColor = calculator.BackColor
         Location = New Point(calculator.Right, calculator.Bottom - Height - calculator.memoryfrm.Height - calculator.trigfn.Height - calculator.engfrm.Height)
         Owner = calculator
     End Sub
 
-    Private Sub trigbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles sadd.Click, spr.Click
+    Private Sub seriesbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles sadd.Click, spr.Click
         calculator.Select()
         ' When s is nonzero, the old expression is cleared before the symbol is pasted, and s is
         ' reset to 0.
@@ -36,7 +36,7 @@ Public Class series
         calculator.trigfn.inv.Checked = False
     End Sub
 
-    Private Sub trign_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub series_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         ' Repainting re-pins the window to the calculator's right edge, stacked above the memory,
         ' trig and engineering windows, so it follows the calculator.
         Location = New Point(calculator.Right, calculator.Bottom - Height - calculator.memoryfrm.Height - calculator.trigfn.Height - calculator.engfrm.Height)
@@ -50,7 +50,7 @@ Public Class series
         calculator.comment.Text = ""
     End Sub
 
-    Private Sub trign_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub series_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         calculator.Select()
     End Sub
 
