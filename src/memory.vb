@@ -152,7 +152,6 @@ Public Class memory
     Private Sub viewall_Click(ByVal sender As Object, ByVal ev As System.EventArgs) Handles viewall.Click
 
         calculator.comment.Text = ""
-        Dim s As String = Convert.ToString(vala)
         MsgBox(A.Text & "=" & Convert.ToString(vala) & Environment.NewLine & _
         B.Text & "=" & Convert.ToString(valb) & Environment.NewLine & _
         C.Text & "=" & Convert.ToString(valc) & Environment.NewLine & _
