@@ -217,13 +217,11 @@ Public Class Number
     End Operator
 
     Public Shared Widening Operator CType(ByVal x As Long) As Number
-        Dim a As New Number(x)
-        Return a
+        Return New Number(x)
     End Operator
 
     Public Shared Widening Operator CType(ByVal x As Double) As Number
-        Dim a As New Number(x)
-        Return a
+        Return New Number(x)
     End Operator
 
     Public Shared Narrowing Operator CType(ByVal x As Number) As String
@@ -332,7 +330,7 @@ Public Class Number
     End Function
 
     Public Sub fr(ByRef s As String)
-        Dim tokens(4) As String
+        Dim tokens() As String
 
         ' s must hold at least four "*"-separated fields, or the indexing below throws.
         tokens = s.Split("*"c)
